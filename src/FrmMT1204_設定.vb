@@ -13,7 +13,7 @@ Public Class FrmMT1204_設定
     Private mstrFile As String = gstrAPL_PATH & "\INI\MT1204_ﾚｼﾞﾏｽﾀﾒﾝﾃ.xml"
     Private Shift_JIS As Encoding = Encoding.GetEncoding("Shift_JIS")
     Private serializer As New XmlSerializer(GetType(mFrmMT1204.XmlData))
-    Private mobjXml As Object
+    Private mobjXml As ValueType
     Private mfld項目 As FieldInfo() = GetType(mFrmMT1204.XmlData).GetFields().Where(Function(f) f.Name <> "Xml名称").ToArray()
 
     Friend dgv項目 As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 160}

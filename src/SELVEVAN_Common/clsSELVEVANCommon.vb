@@ -54,7 +54,7 @@ Namespace Global.SELVEVAN_Common
         ''' objects. Sub Main and the tests start the program through here.
         ''' </summary>
         Public Shared Sub subSELVEVAN_Init()
-            gstrAPL_PATH = Path.GetDirectoryName(GetType(clsSELVEVANCommon).Assembly.Location)
+            gstrAPL_PATH = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
             gstrVER = "Ver " & GetType(clsSELVEVANCommon).Assembly.GetName().Version.ToString()
 
             Dim ini As New Dictionary(Of String, String)

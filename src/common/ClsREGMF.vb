@@ -68,7 +68,7 @@ Namespace Global.common.ClsREGMF
             Using cmd As NpgsqlCommand = fncCommand("SELECT " & strCols & " FROM regmf" & KEY_WHERE)
                 Using rdr As NpgsqlDataReader = cmd.ExecuteReader()
                     If Not rdr.Read() Then Return False
-                    Dim objRow As Object = mudtREGMF(0)
+                    Dim objRow As ValueType = mudtREGMF(0)
                     For i As Integer = 0 To mfldData.Length - 1
                         mfldData(i).SetValue(objRow, rdr.GetValue(i))
                     Next
@@ -102,7 +102,7 @@ Namespace Global.common.ClsREGMF
         ''' <summary>Leaves one empty entry: texts "", numbers 0.</summary>
         Public Sub subレジ集配信_Clear_All()
             ReDim mudtREGMF(0)
-            Dim objRow As Object = mudtREGMF(0)
+            Dim objRow As ValueType = mudtREGMF(0)
             For Each fld As FieldInfo In mfldData
                 If fld.FieldType Is GetType(String) Then fld.SetValue(objRow, "")
             Next
