@@ -59,6 +59,17 @@ Public Class FrmMs_Get
         AddHandler lstMaster.DoubleClick, AddressOf btnOK_Click
     End Sub
 
+    ''' <summary>
+    ''' The field that had the focus has it again when the dialog returns, as on Windows, so that the
+    ''' caller's next focus move runs that field's LostFocus (Mono gives it back only later).
+    ''' </summary>
+    Public Shadows Function ShowDialog() As DialogResult
+        Dim frmCaller As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
+        ShowDialog = MyBase.ShowDialog()
+        frmCaller?.Activate()
+        frmCaller?.ActiveControl?.Focus()
+    End Function
+
     Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
         MyBase.OnVisibleChanged(e)
         If Not Visible Then Return

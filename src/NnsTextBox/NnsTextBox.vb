@@ -46,8 +46,12 @@ Namespace Global.NnsTextBox
         ''' True when strText suits NnsMode and NnsMaxByte; strValue then holds it as NnsFormat shows it.
         ''' </summary>
         Public Function fncCheck(ByVal strText As String, ByRef strValue As String) As Boolean
+            ' dates and times are checked without their / and :
+            Dim strDigits As String = strText
+            If NnsMode = USE_MODE.DATEFORMAT Then strDigits = strText.Replace("/", "")
+            If NnsMode = USE_MODE.TIME_HM Then strDigits = strText.Replace(":", "")
             strValue = strText
-            If NnsMaxByte > 0 AndAlso mencSJIS.GetByteCount(strText) > NnsMaxByte Then Return False
+            If NnsMaxByte > 0 AndAlso mencSJIS.GetByteCount(strDigits) > NnsMaxByte Then Return False
 
             Dim decValue As Decimal
             Select Case NnsMode
@@ -58,15 +62,13 @@ Namespace Global.NnsTextBox
                     If NnsOnlyChar <> "" AndAlso Array.IndexOf(NnsOnlyChar.Split(","c), decValue.ToString()) < 0 Then Return False
 
                 Case USE_MODE.DATEFORMAT
-                    Dim strDate As String = strText.Replace("/", "")
                     Dim dtm As Date
-                    If strDate.Length <> 8 OrElse Not Decimal.TryParse(strDate, Globalization.NumberStyles.None, Nothing, decValue) Then Return False
+                    If strDigits.Length <> 8 OrElse Not Decimal.TryParse(strDigits, Globalization.NumberStyles.None, Nothing, decValue) Then Return False
                     ' 0000/00/00 stands for no date
-                    If decValue <> 0 AndAlso Not Date.TryParseExact(strDate, "yyyyMMdd", Nothing, Globalization.DateTimeStyles.None, dtm) Then Return False
+                    If decValue <> 0 AndAlso Not Date.TryParseExact(strDigits, "yyyyMMdd", Nothing, Globalization.DateTimeStyles.None, dtm) Then Return False
 
                 Case USE_MODE.TIME_HM
-                    Dim strTime As String = strText.Replace(":", "")
-                    If strTime.Length > 4 OrElse Not Decimal.TryParse(strTime, Globalization.NumberStyles.None, Nothing, decValue) Then Return False
+                    If Not Decimal.TryParse(strDigits, Globalization.NumberStyles.None, Nothing, decValue) Then Return False
                     If decValue > 2359 OrElse decValue Mod 100 >= 60 Then Return False
 
                 Case Else

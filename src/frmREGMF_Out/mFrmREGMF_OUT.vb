@@ -61,6 +61,17 @@ Namespace Global.frmREGMF_Out
             AddHandler lstREGMF.DoubleClick, AddressOf btn実行_Click
         End Sub
 
+        ''' <summary>
+        ''' The field that had the focus has it again when the dialog returns, as on Windows, so that the
+        ''' caller's next focus move runs that field's LostFocus (Mono gives it back only later).
+        ''' </summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim frmCaller As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
+            ShowDialog = MyBase.ShowDialog()
+            frmCaller?.Activate()
+            frmCaller?.ActiveControl?.Focus()
+        End Function
+
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             MyBase.OnLoad(e)
             Text = If(mintInMode = 0, "レジ集配信マスタ 検索", "レジ集配信マスタ 出力")
