@@ -15,6 +15,7 @@ Public MustInherit Class ScreenTest
     Protected frm As mFrmMT1204
     Protected Messages As New List(Of String)
     Private mAnswers As New Queue(Of Action(Of Form))
+    Private mErr As Exception
 
     ''' <summary>Runs body on the started screen; setup changes the settings before it starts.</summary>
     Protected Sub Run(ByVal body As Action, Optional ByVal setup As Action = Nothing)
@@ -32,8 +33,9 @@ Public MustInherit Class ScreenTest
                     frm.Show()
                     Application.DoEvents()
                     body()
+                    If mErr IsNot Nothing Then Throw mErr
                 Catch ex As Exception
-                    err = ex
+                    err = If(mErr, ex)
                 Finally
                     tmr.Dispose()
                     If frm IsNot Nothing Then frm.Dispose()
@@ -58,11 +60,18 @@ Public MustInherit Class ScreenTest
         If dlg Is Nothing Then Return
         Dim fldText As FieldInfo = dlg.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If fldText IsNot Nothing Then Messages.Add(CStr(fldText.GetValue(dlg)))
-        If mAnswers.Count > 0 Then
-            mAnswers.Dequeue()(dlg)
-        ElseIf fldText IsNot Nothing Then
-            MessageButton(dlg, 0).PerformClick()
-        End If
+        Try
+            If mAnswers.Count > 0 Then
+                mAnswers.Dequeue()(dlg)
+            ElseIf fldText IsNot Nothing Then
+                MessageButton(dlg, 0).PerformClick()
+            Else
+                Throw New Exception("unexpected dialog " & dlg.Text)
+            End If
+        Catch ex As Exception
+            If mErr Is Nothing Then mErr = ex
+            dlg.Close()
+        End Try
     End Sub
 
     ''' <summary>Button i of an open message box.</summary>
