@@ -39,7 +39,7 @@ Public Class FrmMs_Get
         lstMaster.Columns.Add("コード", 100)
         lstMaster.Columns.Add("名称", 280)
         Controls.Add(lstMaster)
-        For i As Integer = 1 To 0 Step -1
+        For i As Integer = 0 To 1
             pnlCond(i).SetBounds(0, 0, 400, 26)
             pnlCond(i).Dock = DockStyle.Bottom
             lblCond(i).SetBounds(4, 4, 120, 20)

@@ -532,7 +532,8 @@ Partial Public Class mFrmMT1204
 
         ' This call comes only after every flag from 2 up to mintMax_項目 has its final value for
         ' this pass. It has to stay after the loop so that it sees the finished set of shown
-        ' fields.
+        ' fields. It only raises gintLastNns, so the last field of an earlier layout is cleared first.
+        gintLastNns = 0
         sub最後のテキスト()
 
 

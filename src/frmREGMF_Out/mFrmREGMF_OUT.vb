@@ -45,6 +45,8 @@ Namespace Global.frmREGMF_Out
         Friend lstREGMF As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False}
         Friend txtFrom() As TextBox = {New TextBox, New TextBox}
         Friend txtTo() As TextBox = {New TextBox, New TextBox}
+        Private lblCond() As Label = {New Label With {.Bounds = New Rectangle(4, 4, 120, 20)}, New Label With {.Bounds = New Rectangle(4, 4, 120, 20)}}
+        Private pnlCond() As Panel = {New Panel With {.Dock = DockStyle.Bottom, .Height = 26}, New Panel With {.Dock = DockStyle.Bottom, .Height = 26}}
         Friend lblFile As New Label With {.Bounds = New Rectangle(4, 40, 760, 20)}
         Friend WithEvents btn検索 As New Button With {.Text = "検索", .Bounds = New Rectangle(4, 4, 80, 28)}
         Friend WithEvents btn実行 As New Button With {.Bounds = New Rectangle(600, 4, 80, 28)}
@@ -54,6 +56,12 @@ Namespace Global.frmREGMF_Out
             Size = New Size(800, 500)
             StartPosition = FormStartPosition.CenterScreen
             Controls.Add(lstREGMF)
+            For i As Integer = 0 To 1
+                txtFrom(i).SetBounds(130, 2, 80, 20)
+                txtTo(i).SetBounds(230, 2, 80, 20)
+                pnlCond(i).Controls.AddRange({lblCond(i), txtFrom(i), New Label With {.Text = "～", .Bounds = New Rectangle(212, 4, 18, 20)}, txtTo(i)})
+                Controls.Add(pnlCond(i))
+            Next
             Dim pnlButton As New Panel With {.Dock = DockStyle.Bottom, .Height = 64}
             pnlButton.Controls.AddRange({btn検索, btn実行, btn取消, lblFile})
             Controls.Add(pnlButton)
@@ -82,17 +90,12 @@ Namespace Global.frmREGMF_Out
             Dim strName() As String = {If(mstrInCond1_Name = "", "店舗", mstrInCond1_Name), If(mstrInCond2_Name = "", "レジ番号", mstrInCond2_Name)}
             Dim lngFrom() As Long = {mlngInCond1_From, mlngInCond2_From}
             Dim lngTo() As Long = {mlngInCond1_To, mlngInCond2_To}
-            For i As Integer = 1 To 0 Step -1
-                txtFrom(i).SetBounds(130, 2, 80, 20)
+            For i As Integer = 0 To 1
+                pnlCond(i).Visible = blnFlag(i)
+                lblCond(i).Text = strName(i)
                 txtFrom(i).Text = CStr(lngFrom(i))
-                txtTo(i).SetBounds(230, 2, 80, 20)
                 txtTo(i).Text = CStr(lngTo(i))
-                Dim pnlCond As New Panel With {.Dock = DockStyle.Bottom, .Height = 26, .Visible = blnFlag(i)}
-                pnlCond.Controls.AddRange({New Label With {.Text = strName(i), .Bounds = New Rectangle(4, 4, 120, 20)}, txtFrom(i),
-                                           New Label With {.Text = "～", .Bounds = New Rectangle(212, 4, 18, 20)}, txtTo(i)})
-                Controls.Add(pnlCond)
             Next
-            lstREGMF.SendToBack()
             sub一覧表示()
         End Sub
 

@@ -56,6 +56,7 @@ Public Class LookupTests
                 Assert.Equal("佐藤 花子", Header(9))
                 Assert.Equal(2L, glngIni担当者)
                 Assert.False(Field("txt最終受信日").Visible)
+                Assert.Equal(18, gintLastNns)
             End Sub)
     End Sub
 

@@ -74,6 +74,19 @@ Public Class RegisterTests
     End Sub
 
     <Fact>
+    Public Sub F12AsksFirstWhenSetAndNoWritesNothing()
+        Run(Sub()
+                Type("txt店舗ｺｰﾄﾞ", "1")
+                Type("txtレジ番号", "2")
+                Field("txtレジ名_漢字").Text = "変更後"
+                Answer(Sub(dlg) MessageButton(dlg, 1).PerformClick())
+                Key(Keys.F12)
+                Assert.Equal({"　変更登録処理　を実行してもいいですか？　"}, Messages)
+                Assert.Equal("レジ２", Exec("SELECT nm FROM regmf WHERE kaisya = 1 AND tenpo = 1 AND cd = 2"))
+            End Sub, Sub() gblnIni実行chk = True)
+    End Sub
+
+    <Fact>
     Public Sub F8ThenF12DeletesTheRegister()
         Run(Sub()
                 Key(Keys.F8)

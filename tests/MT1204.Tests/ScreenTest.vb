@@ -25,6 +25,7 @@ Public MustInherit Class ScreenTest
                 Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
                 Try
                     subSELVEVAN_Init()
+                    NnsTextBox.NnsTextBox.NnsErrValueSh = False
                     Exec(File.ReadAllText(Path.Combine(gstrAPL_PATH, "mt1204.sql")))
                     setup?.Invoke()
                     AddHandler tmr.Tick, AddressOf subAnswer
