@@ -6,28 +6,11 @@ Imports Npgsql
 ''' nothing. A picked row sets mblnOutFlag, mlngOutCD and mstrOutNM. Each ShowDialog starts afresh.
 ''' </summary>
 Public Class FrmMs_Get
-    Inherits Form
+    Inherits FrmCondBase
 
-    Public mintInMaster As Integer
-    Public mintInKaisya As Integer
-    Public mblnInCond1_Flag As Boolean
-    Public mstrInCond1_Name As String
-    Public mlngInCond1_From As Long
-    Public mlngInCond1_To As Long
-    Public mblnInCond2_Flag As Boolean
-    Public mstrInCond2_Name As String
-    Public mlngInCond2_From As Long
-    Public mlngInCond2_To As Long
-
-    Public mblnOutFlag As Boolean
-    Public mlngOutCD As Long
     Public mstrOutNM As String
 
     Friend lstMaster As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False}
-    Friend txtFrom() As TextBox = {New TextBox, New TextBox}
-    Friend txtTo() As TextBox = {New TextBox, New TextBox}
-    Private lblCond() As Label = {New Label, New Label}
-    Private pnlCond() As Panel = {New Panel, New Panel}
     Friend WithEvents btn検索 As New Button With {.Text = "検索"}
     Friend WithEvents btnOK As New Button With {.Text = "OK"}
     Friend WithEvents btn取消 As New Button With {.Text = "取消", .DialogResult = DialogResult.Cancel}
@@ -39,15 +22,7 @@ Public Class FrmMs_Get
         lstMaster.Columns.Add("コード", 100)
         lstMaster.Columns.Add("名称", 280)
         Controls.Add(lstMaster)
-        For i As Integer = 0 To 1
-            pnlCond(i).SetBounds(0, 0, 400, 26)
-            pnlCond(i).Dock = DockStyle.Bottom
-            lblCond(i).SetBounds(4, 4, 120, 20)
-            txtFrom(i).SetBounds(130, 2, 80, 20)
-            txtTo(i).SetBounds(230, 2, 80, 20)
-            pnlCond(i).Controls.AddRange({lblCond(i), txtFrom(i), New Label With {.Text = "～", .Bounds = New Rectangle(212, 4, 18, 20)}, txtTo(i)})
-            Controls.Add(pnlCond(i))
-        Next
+        subCond_Add()
         Dim pnlButton As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
         btn検索.SetBounds(4, 4, 80, 28)
         btnOK.SetBounds(220, 4, 80, 28)
@@ -59,31 +34,11 @@ Public Class FrmMs_Get
         AddHandler lstMaster.DoubleClick, AddressOf btnOK_Click
     End Sub
 
-    ''' <summary>
-    ''' The field that had the focus has it again when the dialog returns, as on Windows, so that the
-    ''' caller's next focus move runs that field's LostFocus (Mono gives it back only later).
-    ''' </summary>
-    Public Shadows Function ShowDialog() As DialogResult
-        Dim frmCaller As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
-        ShowDialog = MyBase.ShowDialog()
-        frmCaller?.Activate()
-        frmCaller?.ActiveControl?.Focus()
-    End Function
-
     Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
         MyBase.OnVisibleChanged(e)
         If Not Visible Then Return
         mblnOutFlag = False
-        Dim blnFlag() As Boolean = {mblnInCond1_Flag, mblnInCond2_Flag}
-        Dim strName() As String = {mstrInCond1_Name, mstrInCond2_Name}
-        Dim lngFrom() As Long = {mlngInCond1_From, mlngInCond2_From}
-        Dim lngTo() As Long = {mlngInCond1_To, mlngInCond2_To}
-        For i As Integer = 0 To 1
-            pnlCond(i).Visible = blnFlag(i)
-            lblCond(i).Text = strName(i)
-            txtFrom(i).Text = CStr(lngFrom(i))
-            txtTo(i).Text = CStr(lngTo(i))
-        Next
+        subCond_Disp("", "")
         sub一覧表示()
         lstMaster.Focus()
     End Sub
@@ -102,8 +57,8 @@ Public Class FrmMs_Get
         Dim strSQL As String = "SELECT cd, nm FROM " & strTable & " WHERE kaisya = @kaisya"
         Dim lstParam As New List(Of Object) From {"kaisya", mintInKaisya}
         For i As Integer = 0 To 1
-            Dim lngFrom As Long = CLng(Val(txtFrom(i).Text))
-            Dim lngTo As Long = CLng(Val(txtTo(i).Text))
+            Dim lngFrom As Long = fncFrom(i)
+            Dim lngTo As Long = fncTo(i)
             If strCond(i) <> "" AndAlso Not (lngFrom = 0 AndAlso lngTo = 0) Then
                 strSQL &= " AND " & strCond(i) & " BETWEEN @from" & i & " AND @to" & i
                 lstParam.AddRange({"from" & i, lngFrom, "to" & i, lngTo})

@@ -11,28 +11,15 @@ Namespace Global.frmREGMF_Out
     ''' the OUT folder beside the program. mblnIn有効(item number) chooses the columns.
     ''' </summary>
     Public Class mFrmREGMF_OUT
-        Inherits Form
+        Inherits MT1204.FrmCondBase
 
         Public mintInMode As Integer        '0:検索 1:NB(新BOOK)
-        Public mintInMaster As Integer
-        Public mintInKaisya As Integer
         Public mblnIn有効(50) As Boolean
         Public mbln選択 As Boolean
-        Public mblnInCond1_Flag As Boolean
-        Public mstrInCond1_Name As String
-        Public mlngInCond1_From As Long
-        Public mlngInCond1_To As Long
-        Public mblnInCond2_Flag As Boolean
-        Public mstrInCond2_Name As String
-        Public mlngInCond2_From As Long
-        Public mlngInCond2_To As Long
         Public mblnInCond3_Flag As Boolean
         Public mstrInCond3_Name As String
         Public mlngInCond3_From As Long
         Public mlngInCond3_To As Long
-
-        Public mblnOutFlag As Boolean
-        Public mlngOutCD As Long
 
         ''' <summary>Column and item name of each item number of the screen (1 to 22).</summary>
         Private Shared ReadOnly mstr項目() As String = {"", "kaisya 会社コード", "tenpo 店舗コード", "cd レジ番号", "nm レジ名（漢字）",
@@ -43,10 +30,6 @@ Namespace Global.frmREGMF_Out
             "send 最終送信ステータス", "send_cnt 最終送信ＣＮＴ"}
 
         Friend lstREGMF As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False}
-        Friend txtFrom() As TextBox = {New TextBox, New TextBox}
-        Friend txtTo() As TextBox = {New TextBox, New TextBox}
-        Private lblCond() As Label = {New Label With {.Bounds = New Rectangle(4, 4, 120, 20)}, New Label With {.Bounds = New Rectangle(4, 4, 120, 20)}}
-        Private pnlCond() As Panel = {New Panel With {.Dock = DockStyle.Bottom, .Height = 26}, New Panel With {.Dock = DockStyle.Bottom, .Height = 26}}
         Friend lblFile As New Label With {.Bounds = New Rectangle(4, 40, 760, 20)}
         Friend WithEvents btn検索 As New Button With {.Text = "検索", .Bounds = New Rectangle(4, 4, 80, 28)}
         Friend WithEvents btn実行 As New Button With {.Bounds = New Rectangle(600, 4, 80, 28)}
@@ -56,12 +39,7 @@ Namespace Global.frmREGMF_Out
             Size = New Size(800, 500)
             StartPosition = FormStartPosition.CenterScreen
             Controls.Add(lstREGMF)
-            For i As Integer = 0 To 1
-                txtFrom(i).SetBounds(130, 2, 80, 20)
-                txtTo(i).SetBounds(230, 2, 80, 20)
-                pnlCond(i).Controls.AddRange({lblCond(i), txtFrom(i), New Label With {.Text = "～", .Bounds = New Rectangle(212, 4, 18, 20)}, txtTo(i)})
-                Controls.Add(pnlCond(i))
-            Next
+            subCond_Add()
             Dim pnlButton As New Panel With {.Dock = DockStyle.Bottom, .Height = 64}
             pnlButton.Controls.AddRange({btn検索, btn実行, btn取消, lblFile})
             Controls.Add(pnlButton)
@@ -69,33 +47,13 @@ Namespace Global.frmREGMF_Out
             AddHandler lstREGMF.DoubleClick, AddressOf btn実行_Click
         End Sub
 
-        ''' <summary>
-        ''' The field that had the focus has it again when the dialog returns, as on Windows, so that the
-        ''' caller's next focus move runs that field's LostFocus (Mono gives it back only later).
-        ''' </summary>
-        Public Shadows Function ShowDialog() As DialogResult
-            Dim frmCaller As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
-            ShowDialog = MyBase.ShowDialog()
-            frmCaller?.Activate()
-            frmCaller?.ActiveControl?.Focus()
-        End Function
-
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             MyBase.OnLoad(e)
             Text = If(mintInMode = 0, "レジ集配信マスタ 検索", "レジ集配信マスタ 出力")
             btn実行.Text = If(mintInMode = 0, "選択", "出力")
             btn実行.Enabled = mintInMode = 1 OrElse mbln選択
             AcceptButton = btn実行
-            Dim blnFlag() As Boolean = {mblnInCond1_Flag, mblnInCond2_Flag}
-            Dim strName() As String = {If(mstrInCond1_Name = "", "店舗", mstrInCond1_Name), If(mstrInCond2_Name = "", "レジ番号", mstrInCond2_Name)}
-            Dim lngFrom() As Long = {mlngInCond1_From, mlngInCond2_From}
-            Dim lngTo() As Long = {mlngInCond1_To, mlngInCond2_To}
-            For i As Integer = 0 To 1
-                pnlCond(i).Visible = blnFlag(i)
-                lblCond(i).Text = strName(i)
-                txtFrom(i).Text = CStr(lngFrom(i))
-                txtTo(i).Text = CStr(lngTo(i))
-            Next
+            subCond_Disp("店舗", "レジ番号")
             sub一覧表示()
         End Sub
 
@@ -117,8 +75,8 @@ Namespace Global.frmREGMF_Out
             Dim lstRows As New List(Of String())
             Using cmd As NpgsqlCommand = gobjCommDB.fncCommand("SELECT " & strCols & "cd FROM regmf WHERE kaisya = @kaisya" &
                                                                " AND tenpo BETWEEN @from1 AND @to1 AND cd BETWEEN @from2 AND @to2 ORDER BY tenpo, cd",
-                                                               "kaisya", mintInKaisya, "from1", CLng(Val(txtFrom(0).Text)), "to1", CLng(Val(txtTo(0).Text)),
-                                                               "from2", CLng(Val(txtFrom(1).Text)), "to2", CLng(Val(txtTo(1).Text)))
+                                                               "kaisya", mintInKaisya, "from1", fncFrom(0), "to1", fncTo(0),
+                                                               "from2", fncFrom(1), "to2", fncTo(1))
                 Using rdr As NpgsqlDataReader = cmd.ExecuteReader()
                     While rdr.Read()
                         Dim strRow(rdr.FieldCount - 1) As String

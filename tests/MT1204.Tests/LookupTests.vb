@@ -4,11 +4,16 @@ Public Class LookupTests
     Inherits ScreenTest
 
     ''' <summary>Picks the row of code strCode in the open look-up and presses OK.</summary>
-    Private Shared Sub Pick(ByVal dlg As Form, ByVal strCode As String, Optional ByRef lstCodes As List(Of String) = Nothing)
+    Private Shared Sub Pick(ByVal dlg As Form, ByVal strCode As String)
         Dim frmGet As FrmMs_Get = DirectCast(dlg, FrmMs_Get)
         Dim item As ListViewItem = frmGet.lstMaster.Items.Cast(Of ListViewItem).First(Function(i) i.Text = strCode)
         item.Selected = True
         frmGet.btnOK.PerformClick()
+    End Sub
+
+    Private Shared Sub TypePassword(ByVal dlg As Form, ByVal strPassWord As String)
+        DirectCast(dlg, FrmPassWord).txtPassWord.Text = strPassWord
+        DirectCast(dlg, FrmPassWord).btnOK.PerformClick()
     End Sub
 
     <Fact>
@@ -46,11 +51,7 @@ Public Class LookupTests
     Public Sub ShiftF1SignsInAnOperatorWithTheirPassword()
         Run(Sub()
                 Answer(Sub(dlg) Pick(dlg, "2"))
-                Answer(Sub(dlg)
-                           Dim frmPass As FrmPassWord = DirectCast(dlg, FrmPassWord)
-                           frmPass.txtPassWord.Text = "1234"
-                           frmPass.btnOK.PerformClick()
-                       End Sub)
+                Answer(Sub(dlg) TypePassword(dlg, "1234"))
                 Key(Keys.ShiftKey)
                 Key(Keys.F1 Or Keys.Shift)
                 Assert.Equal("佐藤 花子", Header(9))
@@ -64,11 +65,7 @@ Public Class LookupTests
     Public Sub WrongPasswordSignsNobodyIn()
         Run(Sub()
                 Answer(Sub(dlg) Pick(dlg, "2"))
-                Answer(Sub(dlg)
-                           Dim frmPass As FrmPassWord = DirectCast(dlg, FrmPassWord)
-                           frmPass.txtPassWord.Text = "1111"
-                           frmPass.btnOK.PerformClick()
-                       End Sub)
+                Answer(Sub(dlg) TypePassword(dlg, "1111"))
                 Answer(Sub(dlg) MessageButton(dlg, 0).PerformClick())
                 Answer(Sub(dlg) DirectCast(dlg, FrmMs_Get).btn取消.PerformClick())
                 Key(Keys.ShiftKey)
@@ -88,11 +85,7 @@ Public Class LookupTests
             Sub()
                 glngIni担当者 = 99
                 Answer(Sub(dlg) Pick(dlg, "2"))
-                Answer(Sub(dlg)
-                           Dim frmPass As FrmPassWord = DirectCast(dlg, FrmPassWord)
-                           frmPass.txtPassWord.Text = "1234"
-                           frmPass.btnOK.PerformClick()
-                       End Sub)
+                Answer(Sub(dlg) TypePassword(dlg, "1234"))
             End Sub)
     End Sub
 End Class
