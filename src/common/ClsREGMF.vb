@@ -43,29 +43,26 @@ Namespace Global.common.ClsREGMF
         Private mobjDB As clsCommDB
 
         Private Shared ReadOnly mfldData() As FieldInfo = GetType(Data).GetFields()
+        Private Shared ReadOnly mstrColumn() As String = mfldData.Select(Function(f) f.Name.Substring(4).ToLower()).ToArray()
+        Private Shared ReadOnly mstrColumns As String = String.Join(", ", mstrColumn)
         Private Const KEY_WHERE As String = " WHERE kaisya = @kaisya AND tenpo = @tenpo AND cd = @cd"
 
         Public Sub New(ByVal objDB As clsCommDB)
             mobjDB = objDB
         End Sub
 
-        Private Shared Function fncColumn(ByVal fld As FieldInfo) As String
-            Return fld.Name.Substring(4).ToLower()
-        End Function
-
         ''' <summary>A command with every field of mudtREGMF(0) and the operator as parameters.</summary>
         Private Function fncCommand(ByVal strSQL As String) As NpgsqlCommand
             Dim cmd As NpgsqlCommand = mobjDB.fncCommand(strSQL, "tanto", mlngTANTO)
-            For Each fld As FieldInfo In mfldData
-                cmd.Parameters.AddWithValue(fncColumn(fld), If(fld.GetValue(mudtREGMF(0)), CObj("")))
+            For i As Integer = 0 To mfldData.Length - 1
+                cmd.Parameters.AddWithValue(mstrColumn(i), If(mfldData(i).GetValue(mudtREGMF(0)), CObj("")))
             Next
             Return cmd
         End Function
 
         ''' <summary>Reads the row of mudtREGMF(0)'s key into mudtREGMF(0); True when found.</summary>
         Public Function fncレジ集配信_get() As Boolean
-            Dim strCols As String = String.Join(", ", mfldData.Select(AddressOf fncColumn))
-            Using cmd As NpgsqlCommand = fncCommand("SELECT " & strCols & " FROM regmf" & KEY_WHERE)
+            Using cmd As NpgsqlCommand = fncCommand("SELECT " & mstrColumns & " FROM regmf" & KEY_WHERE)
                 Using rdr As NpgsqlDataReader = cmd.ExecuteReader()
                     If Not rdr.Read() Then Return False
                     Dim objRow As ValueType = mudtREGMF(0)
@@ -79,15 +76,14 @@ Namespace Global.common.ClsREGMF
         End Function
 
         Public Function fncレジ集配信_新規() As Boolean
-            Dim strCols As String = String.Join(", ", mfldData.Select(AddressOf fncColumn))
-            Using cmd As NpgsqlCommand = fncCommand("INSERT INTO regmf (" & strCols & ", tanto) VALUES (@" &
-                                                    strCols.Replace(", ", ", @") & ", @tanto)")
+            Using cmd As NpgsqlCommand = fncCommand("INSERT INTO regmf (" & mstrColumns & ", tanto) VALUES (@" &
+                                                    String.Join(", @", mstrColumn) & ", @tanto)")
                 Return cmd.ExecuteNonQuery() = 1
             End Using
         End Function
 
         Public Function fncレジ集配信_変更() As Boolean
-            Dim strSet As String = String.Join(", ", mfldData.Select(Function(f) fncColumn(f) & " = @" & fncColumn(f)))
+            Dim strSet As String = String.Join(", ", mstrColumn.Select(Function(c) c & " = @" & c))
             Using cmd As NpgsqlCommand = fncCommand("UPDATE regmf SET " & strSet & ", tanto = @tanto" & KEY_WHERE)
                 Return cmd.ExecuteNonQuery() = 1
             End Using
