@@ -1,10 +1,10 @@
 ''' <summary>
 ''' The base of the list dialogs (FrmMs_Get, mFrmREGMF_OUT): the master, company and conditions 1
 ''' and 2 handed in by the caller (a condition whose flag is set is shown as a range for the user
-''' to change), the picked code, and the caller's focus given back when the dialog returns.
+''' to change) and the picked code.
 ''' </summary>
 Public Class FrmCondBase
-    Inherits Form
+    Inherits FrmDialogBase
 
     Public mintInMaster As Integer
     Public mintInKaisya As Integer
@@ -58,17 +58,6 @@ Public Class FrmCondBase
 
     Protected Function fncTo(ByVal i As Integer) As Long
         Return CLng(Val(txtTo(i).Text))
-    End Function
-
-    ''' <summary>
-    ''' The field that had the focus has it again when the dialog returns, as on Windows, so that the
-    ''' caller's next focus move runs that field's LostFocus (Mono gives it back only later).
-    ''' </summary>
-    Public Shadows Function ShowDialog() As DialogResult
-        Dim frmCaller As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
-        ShowDialog = MyBase.ShowDialog()
-        frmCaller?.Activate()
-        frmCaller?.ActiveControl?.Focus()
     End Function
 
 End Class

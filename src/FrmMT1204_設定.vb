@@ -8,7 +8,7 @@ Imports System.Xml.Serialization
 ''' with its 14 definition fields. OK writes the file back; the screen reads it at its next start.
 ''' </summary>
 Public Class FrmMT1204_設定
-    Inherits Form
+    Inherits FrmDialogBase
 
     Private mstrFile As String = gstrAPL_PATH & "\INI\MT1204_ﾚｼﾞﾏｽﾀﾒﾝﾃ.xml"
     Private Shift_JIS As Encoding = Encoding.GetEncoding("Shift_JIS")

@@ -3,7 +3,7 @@
 ''' dialog closes, 0 when cancelled. Each ShowDialog starts afresh.
 ''' </summary>
 Public Class FrmPassWord
-    Inherits Form
+    Inherits FrmDialogBase
 
     Public mintPassWord As Integer
 

@@ -90,6 +90,7 @@ Public Class DialogTests
                     Key(Keys.ShiftKey)
                     Key(Keys.F5 Or Keys.Shift)
                     Assert.Equal("レジ名（漢字）:", Caption("lblレジ名_漢字"))
+                    Assert.True(frm.ActiveControl.Focused)
                 End Sub)
             Run(Sub()
                     Assert.Equal("レジ名称:", Caption("lblレジ名_漢字"))

@@ -62,17 +62,23 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub WrongPasswordSignsNobodyIn()
+    Public Sub WrongPasswordSignsNobodyInAndTheListComesBack()
         Run(Sub()
                 Answer(Sub(dlg) Pick(dlg, "2"))
                 Answer(Sub(dlg) TypePassword(dlg, "1111"))
                 Answer(Sub(dlg) MessageButton(dlg, 0).PerformClick())
-                Answer(Sub(dlg) DirectCast(dlg, FrmMs_Get).btn取消.PerformClick())
+                Answer(Sub(dlg)
+                           Assert.Equal("山田 太郎", Header(9))
+                           Assert.Equal(1L, glngIni担当者)
+                           Pick(dlg, "2")
+                       End Sub)
+                Answer(Sub(dlg) TypePassword(dlg, "1234"))
                 Key(Keys.ShiftKey)
                 Key(Keys.F1 Or Keys.Shift)
                 Assert.Equal({"パスワードが違います。担当者入力できません"}, Messages)
-                Assert.Equal("山田 太郎", Header(9))
-                Assert.Equal(1L, glngIni担当者)
+                Assert.Equal("佐藤 花子", Header(9))
+                Assert.Equal(2L, glngIni担当者)
+                Assert.False(Field("txt最終受信日").Visible)
             End Sub)
     End Sub
 
