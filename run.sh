@@ -31,11 +31,11 @@ psql -h localhost -U mt1204 -d mt1204 -tc "SELECT to_regclass('regmf')" | grep -
 export MONO_IOMAP=all
 case "$1" in
     test)
-        xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/MT1204.Tests ;;
+        xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test tests/MT1204.Tests ;;
     start)
         dotnet build src/MT1204.vbproj
         if [ -n "$DISPLAY" ]; then mono src/bin/Debug/net48/MT1204.exe
-        else xvfb-run -a -s "-screen 0 1280x1024x24" mono src/bin/Debug/net48/MT1204.exe; fi ;;
+        else xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono src/bin/Debug/net48/MT1204.exe; fi ;;
     *)
         echo "usage: bash run.sh test|start"; exit 2 ;;
 esac
