@@ -151,6 +151,7 @@ Partial Public Class mFrmMT1204
         ' throws if that entry is not numeric.
         Do While CLng(CntHP.mcntHP_NAME(8)) <= 0
             subTANTO_Get(False)
+            CntHP.mcntHP_NAME(8) = glngIni担当者
         Loop
         CntHP.mcntHP_Disp()
         ' Runs last, so its Focus call comes after the layout is loaded.

@@ -240,6 +240,7 @@ Partial Public Class mFrmMT1204
                             lbl最終受信時間.Visible = True
                             txt最終受信時間.Visible = True
 
+                            lbl最終受信時間.Text = mudt項目Data(i).mstrName
                             lbl最終受信時間.Top = mudt項目Data(i).mintLine
                             txt最終受信時間.Top = mudt項目Data(i).mintLine
                             lbl最終受信時間.Left = mudt項目Data(i).mintPos1

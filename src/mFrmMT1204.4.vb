@@ -302,6 +302,7 @@ Partial Public Class mFrmMT1204
                     ' works after f is cleared.
                     f = Nothing
                     .mintInMode = 0
+                    .Dispose()
                 End With
 
                 '次候補
@@ -432,6 +433,7 @@ Partial Public Class mFrmMT1204
                     txtレジ番号.Text = Format(.mlngOutCD, "0000")
                     SelectNextControl(ActiveControl, True, True, True, True)
                 End If
+                .Dispose()
             End With
 
         Else
@@ -788,7 +790,7 @@ Partial Public Class mFrmMT1204
             mblnERR_On = False
             txtレジ番号.Enabled = False
             subFkey_Function()
-            txtレジ番号.Focus()
+            txtレジ名_漢字.Focus()
 
             CntFP.mcntFPstrMsg = ""
             CntFP.cntsubFP_Disp(5)      '店舗

@@ -186,8 +186,8 @@ Partial Public Class mFrmMT1204
         strファイル名前 = ""
 
         strパス = txt受信ディレクトリー.Text.Trim
-        ' Dir returns an empty string when nothing matches the path with the Normal attribute.
-        strファイル名前 = Dir(strパス, FileAttribute.Normal)
+        ' Dir returns an empty string when no file or folder matches the path.
+        strファイル名前 = Dir(strパス, FileAttribute.Directory)
 
         If strファイル名前 = vbNullString Then
             '   ファイルが存在しない時
@@ -258,10 +258,10 @@ Partial Public Class mFrmMT1204
                        "メンテナンス中に他で登録されたと思われます。", Nothing, "警告")
                 blnRtn = False
             Else
-                ' The folder step runs after the insert, whatever the insert returned.
+                ' The folder step runs only when the insert succeeded.
                 blnRtn = fnc新規登録処理()
                 '新規登録時のみ 受信ディレクトリ作成
-                Call sub受信ディレクトリー作成処理()
+                If blnRtn Then Call sub受信ディレクトリー作成処理()
             End If
 
         Else
@@ -527,13 +527,9 @@ Partial Public Class mFrmMT1204
             .mudtREGMF(0).mintTNMTNO = gintIni端末              'Root情報として必要最低限の項目のみセット
             .mudtREGMF(0).mstrPGMID = gstrPGMID
 
-            gobjRegmf.fncレジ集配信_変更()
+            fnc変更処理 = gobjRegmf.fncレジ集配信_変更()
 
         End With
-
-        ' Always True, so sub実行処理 reports success for any change that returns without an
-        ' exception.
-        fnc変更処理 = True
 
     End Function
 
@@ -554,11 +550,9 @@ Partial Public Class mFrmMT1204
             .mudtREGMF(0).mintTENPO = mintTenpo
             .mudtREGMF(0).mintCD = mintRegmf
 
-            gobjRegmf.fncレジ集配信_削除()
+            fnc削除処理 = gobjRegmf.fncレジ集配信_削除()
 
         End With
-
-        fnc削除処理 = True
 
     End Function
 

@@ -83,13 +83,18 @@ Public Class LookupTests
     End Sub
 
     <Fact>
-    Public Sub UnknownOperatorAtStartShowsTheList()
+    Public Sub StartWithoutOperatorShowsTheListUntilOneSignsIn()
         Run(Sub()
                 Assert.Equal("佐藤 花子", Header(9))
                 Assert.Equal(2L, glngIni担当者)
             End Sub,
             Sub()
-                glngIni担当者 = 99
+                glngIni担当者 = 0
+                Answer(Sub(dlg) DirectCast(dlg, FrmMs_Get).btn取消.PerformClick())
+                Answer(Sub(dlg) Pick(dlg, "2"))
+                Answer(Sub(dlg) TypePassword(dlg, "1111"))
+                Answer(Sub(dlg) MessageButton(dlg, 0).PerformClick())
+                Answer(Sub(dlg) DirectCast(dlg, FrmMs_Get).btn取消.PerformClick())
                 Answer(Sub(dlg) Pick(dlg, "2"))
                 Answer(Sub(dlg) TypePassword(dlg, "1234"))
             End Sub)

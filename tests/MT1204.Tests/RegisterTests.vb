@@ -87,6 +87,23 @@ Public Class RegisterTests
     End Sub
 
     <Fact>
+    Public Sub F12SaysSoWhenTheDatabaseTakesNoChangeOrDelete()
+        Run(Sub()
+                Exec("CREATE RULE regmf_keep AS ON UPDATE TO regmf DO INSTEAD NOTHING;" &
+                     "CREATE RULE regmf_keep_d AS ON DELETE TO regmf DO INSTEAD NOTHING")
+                Type("txt店舗ｺｰﾄﾞ", "1")
+                Type("txtレジ番号", "2")
+                Field("txtレジ名_漢字").Text = "変更後"
+                Key(Keys.F12)
+                Key(Keys.F8)
+                Type("txt店舗ｺｰﾄﾞ", "1")
+                Type("txtレジ番号", "3")
+                Key(Keys.F12)
+                Assert.Equal({"レジ番号 : 2 の登録(削除)に失敗しました。", "レジ番号 : 3 の登録(削除)に失敗しました。"}, Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub F8ThenF12DeletesTheRegister()
         Run(Sub()
                 Key(Keys.F8)
