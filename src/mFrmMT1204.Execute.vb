@@ -336,16 +336,14 @@ Partial Public Class mFrmMT1204
                     .mudtREGMF(0).mintRECVTIME = CInt(Replace(txt最終受信時間.Text.Trim, ":", ""))
                 End If
             End If
-            ' F検索 is 11, so this tests the same flag slot as a literal 11 would. F実行, F担当 and F設定
-            ' below are 12, 13 and 17.
-            If mbln有効(F検索) Then
+            If mbln有効(11) Then
                 If txt最終受信ステータス.Text = "" Then
                     .mudtREGMF(0).mintRECV = 0
                 Else
                     .mudtREGMF(0).mintRECV = CInt(txt最終受信ステータス.Text.Trim)
                 End If
             End If
-            If mbln有効(F実行) Then
+            If mbln有効(12) Then
                 If txt最終受信ＣＮＴ.Text = "" Then
                     .mudtREGMF(0).mintRECV_CNT = 0
                 Else
@@ -354,7 +352,7 @@ Partial Public Class mFrmMT1204
             End If
 
 
-            If mbln有効(F担当) Then
+            If mbln有効(13) Then
                 If txt最終ＥＯＤ日.Text = "" Then
                     .mudtREGMF(0).mintEODDATE = 0
                 Else
@@ -383,7 +381,7 @@ Partial Public Class mFrmMT1204
                 End If
             End If
 
-            If mbln有効(F設定) Then
+            If mbln有効(17) Then
                 If txt配信区分.Text = "" Then
                     .mudtREGMF(0).mintSEND_SW = 0
                 Else

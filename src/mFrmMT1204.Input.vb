@@ -762,13 +762,13 @@ Partial Public Class mFrmMT1204
             txt受信ディレクトリー.Text = mudt項目Data(8).mstrNewSet.Trim                                                           '受信ディレクトリー  
             txt最終受信日.Text = Format(mudt項目Data(9).mstrNewSet.Trim, "0000/00/00")                                            '最終受信日
             txt最終受信時間.Text = Format(mudt項目Data(10).mstrNewSet.Trim, "00:00")                                              '最終受信時間
-            txt最終受信ステータス.Text = Format(CInt(mudt項目Data(F検索).mstrNewSet.Trim), "0")                                    '最終受信ステータス
-            txt最終受信ＣＮＴ.Text = Format(CInt(mudt項目Data(F実行).mstrNewSet.Trim), "###0")                                     '最終受信ＣＮＴ
-            txt最終ＥＯＤ日.Text = Format(mudt項目Data(F担当).mstrNewSet.Trim, "0000/00/00")                 '最終ＥＯＤ日
+            txt最終受信ステータス.Text = Format(CInt(mudt項目Data(11).mstrNewSet.Trim), "0")                                    '最終受信ステータス
+            txt最終受信ＣＮＴ.Text = Format(CInt(mudt項目Data(12).mstrNewSet.Trim), "###0")                                     '最終受信ＣＮＴ
+            txt最終ＥＯＤ日.Text = Format(mudt項目Data(13).mstrNewSet.Trim, "0000/00/00")                 '最終ＥＯＤ日
             txt最終ＥＯＤ時間.Text = Format(mudt項目Data(14).mstrNewSet.Trim, "00:00")                                             '最終ＥＯＤ時間
             txt最終ＥＯＤステータス.Text = Format(CInt(mudt項目Data(15).mstrNewSet.Trim), "0")                                     '最終ＥＯＤステータス
             txt最終ＥＯＤＣＮＴ.Text = Format(CInt(mudt項目Data(16).mstrNewSet.Trim), "###0")                                      '最終ＥＯＤＣＮＴ
-            txt配信区分.Text = Format(CInt(mudt項目Data(F設定).mstrNewSet.Trim), "0")                                             '配信区分
+            txt配信区分.Text = Format(CInt(mudt項目Data(17).mstrNewSet.Trim), "0")                                             '配信区分
             txt最終送信日.Text = Format(mudt項目Data(19).mstrNewSet.Trim, "0000/00/00")                                            '最終送信日
             txt最終送信時間.Text = Format(mudt項目Data(20).mstrNewSet.Trim, "00:00")                                              '最終送信時間
             txt最終送信ステータス.Text = Format(CInt(mudt項目Data(21).mstrNewSet.Trim), "0")                                        '最終送信ステータス
