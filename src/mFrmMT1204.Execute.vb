@@ -225,11 +225,11 @@ Partial Public Class mFrmMT1204
         '実行確認が必要な場合のみ確認する
         If gblnIni実行chk = True Then
             ' Any other mode value leaves the confirmation text empty.
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 strMsg = "　新規登録処理　" & "を実行してもいいですか？　"
-            ElseIf mint処理区分 = 2 Then
+            ElseIf mint処理区分 = 変更 Then
                 strMsg = "　変更登録処理　" & "を実行してもいいですか？　"
-            ElseIf mint処理区分 = 3 Then
+            ElseIf mint処理区分 = 削除 Then
                 strMsg = "　削除処理　" & "を実行してもいいですか？　"
             End If
 
@@ -252,7 +252,7 @@ Partial Public Class mFrmMT1204
             blnExists = gobjRegmf.fncレジ集配信_get()
         End With
 
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
             If blnExists = True Then
                 MsgBox("すでに登録されています。" & vbCrLf & vbCrLf & _
                        "メンテナンス中に他で登録されたと思われます。", Nothing, "警告")
@@ -271,7 +271,7 @@ Partial Public Class mFrmMT1204
                 blnRtn = False
             Else
                 ' In this branch, any mode other than 2 deletes.
-                If mint処理区分 = 2 Then
+                If mint処理区分 = 変更 Then
                     blnRtn = fnc変更処理()
                 Else
                     blnRtn = fnc削除処理()
@@ -280,11 +280,11 @@ Partial Public Class mFrmMT1204
         End If
 
         If blnRtn Then          '正常処理  処理した旨をMessageとして表示
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 CntFP.mcntFPstrMsg = "レジ番号 : " & mintRegmf & " を新規登録しました。"
-            ElseIf mint処理区分 = 2 Then
+            ElseIf mint処理区分 = 変更 Then
                 CntFP.mcntFPstrMsg = "レジ番号 : " & mintRegmf & " を変更登録しました。"
-            ElseIf mint処理区分 = 3 Then
+            ElseIf mint処理区分 = 削除 Then
                 CntFP.mcntFPstrMsg = "レジ番号 : " & mintRegmf & " を削除しました。"
             End If
             '処理終了の場合はF5（新規登録） ファンクションパネルにMessageを表示

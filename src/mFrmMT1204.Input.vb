@@ -55,13 +55,13 @@ Partial Public Class mFrmMT1204
         txt最終送信ＣＮＴ.Text = ""
 
         '共通処理
-        Fkey(1) = True
-        Fkey(3) = True
-        Fkey(5) = True
-        Fkey(6) = True
-        Fkey(7) = True
-        Fkey(8) = True
-        Fkey(9) = True
+        Fkey(F終了) = True
+        Fkey(F中止) = True
+        Fkey(Fフリー) = True
+        Fkey(F新規) = True
+        Fkey(F変更) = True
+        Fkey(F削除) = True
+        Fkey(F出力) = True
         Fkey(F検索) = True
         Fkey(F実行) = False
         Fkey(F担当) = True
@@ -73,7 +73,7 @@ Partial Public Class mFrmMT1204
 
         ' Only startup modes 0 to 2 are applied. Any other ini value leaves the current mode
         ' unchanged.
-        If gintIniメンテMode < 3 Then
+        If gintIniメンテMode < 削除 Then
             mint処理区分 = gintIniメンテMode
             sub処理区分画面設定()
         End If
@@ -102,9 +102,9 @@ Partial Public Class mFrmMT1204
 
         If e.KeyCode = System.Windows.Forms.Keys.ShiftKey Then
             CntFP.cntsubFP_Disp(2)
-        ElseIf e.KeyCode >= 112 And e.KeyCode <= 135 Then        'ファンクションキー
+        ElseIf e.KeyCode >= System.Windows.Forms.Keys.F1 And e.KeyCode <= System.Windows.Forms.Keys.F24 Then        'ファンクションキー
 
-            CntFP.cntFkey_Down_Chk(e.KeyCode - 111)
+            CntFP.cntFkey_Down_Chk(e.KeyCode - System.Windows.Forms.Keys.F1 + 1)
 
         Else
 
@@ -187,7 +187,7 @@ Partial Public Class mFrmMT1204
             txt最終送信ステータス.NnsExitCheck = True
             txt最終送信ＣＮＴ.NnsExitCheck = True
         Else
-            If ((1 = intI) Or (3 = intI) Or (F担当 = intI)) Then
+            If ((F終了 = intI) Or (F中止 = intI) Or (F担当 = intI)) Then
                 Select Case CInt(ActiveControl.Tag)
                     Case 2
                         txt店舗ｺｰﾄﾞ.NnsExitCheck = False
@@ -247,29 +247,29 @@ Partial Public Class mFrmMT1204
         ' Keys 5 to 8 select modes 0 to 3, which sub処理区分画面設定 shows as free, new, change and
         ' delete.
         Select Case e
-            Case 1
+            Case F終了
                 Me.Close()
 
-            Case 3          '画面クリア（CnlSet）
+            Case F中止          '画面クリア（CnlSet）
                 sub画面初期化()
 
-            Case 5
-                mint処理区分 = 0
+            Case Fフリー
+                mint処理区分 = フリー
                 sub処理区分画面設定()
 
-            Case 6
-                mint処理区分 = 1
+            Case F新規
+                mint処理区分 = 新規
                 sub処理区分画面設定()
 
-            Case 7
-                mint処理区分 = 2
+            Case F変更
+                mint処理区分 = 変更
                 sub処理区分画面設定()
 
-            Case 8
-                mint処理区分 = 3
+            Case F削除
+                mint処理区分 = 削除
                 sub処理区分画面設定()
 
-            Case 9          '１ページ
+            Case F出力          '１ページ
                 Dim f As New mFrmREGMF_OUT
                 With f
                     .mintInMode = 1             'マスタ出力処理  0:出力なし　1:NB（新BOOK)　　２：BOOK番号帳　３．小メッセ
@@ -347,31 +347,31 @@ Partial Public Class mFrmMT1204
     Private Sub sub処理区分画面設定()
 
         Select Case mint処理区分
-            Case 0
+            Case フリー
                 BackColor = gcolBフリー
                 lbl処理区分.ForeColor = gcolFフリー
                 lbl処理区分.Text = gstrフリー処理
 
 
-            Case 1
+            Case 新規
                 BackColor = gcolB新規              ''処理区分の背景色を新規登録にする
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF新規   ''処理区分のテキストを新規登録にする
                 lbl処理区分.Text = gstr新規処理
 
-            Case 2
+            Case 変更
                 BackColor = gcolB変更             ''処理区分の背景色を変更登録にする
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF変更  ''処理区分のテキストを変更登録にする
                 lbl処理区分.Text = gstr変更処理
 
-            Case 3
+            Case 削除
                 BackColor = gcolB削除             ''処理区分の背景色を削除登録にする
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF削除  ''処理区分のテキストを削除登録にする
                 lbl処理区分.Text = gstr削除処理
 
-            Case 4
+            Case 出力
                 BackColor = gcolB印字             ''処理区分の背景色を印字登録にする
                 lbl処理区分.Text = gstr印字処理
                 lbl処理区分.ForeColor = gcolF印字  ''処理区分のテキストを印字登録にする
@@ -569,18 +569,18 @@ Partial Public Class mFrmMT1204
 
         '店舗ｺｰﾄﾞ自動設定機能
         '変更削除機能　の時
-        If mint処理区分 = 0 Or mint処理区分 = 2 Or mint処理区分 = 3 Or mint処理区分 = 1 Then
+        If mint処理区分 = フリー Or mint処理区分 = 変更 Or mint処理区分 = 削除 Or mint処理区分 = 新規 Then
 
             lbl店舗名称.Text = ""
             lbl店舗名称.Text = gobjTenpo.mudtTENPO(0).mstrNM
             sub処理区分画面設定()
-            Fkey(1) = False               '共通処理
-            Fkey(3) = True
-            Fkey(5) = True
-            Fkey(6) = True
-            Fkey(7) = True
-            Fkey(8) = True
-            Fkey(9) = True
+            Fkey(F終了) = False               '共通処理
+            Fkey(F中止) = True
+            Fkey(Fフリー) = True
+            Fkey(F新規) = True
+            Fkey(F変更) = True
+            Fkey(F削除) = True
+            Fkey(F出力) = True
             Fkey(F検索) = True
             Fkey(F実行) = False
             Fkey(F担当) = False
@@ -608,7 +608,7 @@ Partial Public Class mFrmMT1204
 
         ' An unknown store is reported only in free and new modes. In change and delete modes
         ' nothing happens.
-        If mint処理区分 = 0 Or mint処理区分 = 1 Then            'フリーまたは新規のとき
+        If mint処理区分 = フリー Or mint処理区分 = 新規 Then            'フリーまたは新規のとき
 
             lbl店舗名称.Text = intTenpo & " は未登録です。"
             MsgBox("店舗コードは未登録です。", MsgBoxStyle.OkOnly, "注意")
@@ -619,13 +619,13 @@ Partial Public Class mFrmMT1204
 
             sub処理区分画面設定()
 
-            Fkey(1) = False               '共通処理
-            Fkey(3) = True
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = False
-            Fkey(8) = False
-            Fkey(9) = False
+            Fkey(F終了) = False               '共通処理
+            Fkey(F中止) = True
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
+            Fkey(F変更) = False
+            Fkey(F削除) = False
+            Fkey(F出力) = False
             Fkey(F検索) = False
             Fkey(F実行) = True
             Fkey(F担当) = False
@@ -700,24 +700,24 @@ Partial Public Class mFrmMT1204
 
         'レジ番号があった場合
         '変更削除機能　の時
-        If mint処理区分 = 0 Or mint処理区分 = 2 Or mint処理区分 = 3 Then
+        If mint処理区分 = フリー Or mint処理区分 = 変更 Or mint処理区分 = 削除 Then
 
             subレジ集配信内容表示()
             lblレジ番号コメント.Text = ""
 
-            If mint処理区分 = 0 Then
-                mint処理区分 = 2
+            If mint処理区分 = フリー Then
+                mint処理区分 = 変更
             End If
 
             sub処理区分画面設定()
 
-            Fkey(1) = False               '共通処理
-            Fkey(3) = True
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = True
-            Fkey(8) = True
-            Fkey(9) = False
+            Fkey(F終了) = False               '共通処理
+            Fkey(F中止) = True
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
+            Fkey(F変更) = True
+            Fkey(F削除) = True
+            Fkey(F出力) = False
             Fkey(F検索) = False
             Fkey(F実行) = True
             Fkey(F担当) = False
@@ -751,9 +751,9 @@ Partial Public Class mFrmMT1204
 
         ' A missing record starts a new entry in free or new mode, filled from each item's
         ' mstrNewSet. In change or delete mode it is an error.
-        If mint処理区分 = 0 Or mint処理区分 = 1 Then
+        If mint処理区分 = フリー Or mint処理区分 = 新規 Then
             lblレジ番号コメント.Text = ""
-            mint処理区分 = 1
+            mint処理区分 = 新規
 
             '項目に表示
 
@@ -776,13 +776,13 @@ Partial Public Class mFrmMT1204
 
             sub処理区分画面設定()
 
-            Fkey(1) = False               '共通処理
-            Fkey(3) = True
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = False
-            Fkey(8) = False
-            Fkey(9) = False
+            Fkey(F終了) = False               '共通処理
+            Fkey(F中止) = True
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
+            Fkey(F変更) = False
+            Fkey(F削除) = False
+            Fkey(F出力) = False
             Fkey(F検索) = False
             Fkey(F実行) = True
             Fkey(F担当) = False
