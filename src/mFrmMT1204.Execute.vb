@@ -67,36 +67,33 @@ Partial Public Class mFrmMT1204
     '  レジ集配信内容表示
     Private Sub subレジ集配信内容表示()
         ' Always slot 0, so only the first record in mudtREGMF is shown.
-        Dim lngIndex As Integer
-
-        lngIndex = 0
         With gobjRegmf
-            txtレジ名_漢字.Text = .mudtREGMF(lngIndex).mstrNM
-            txt送受信休止.Text = Format(.mudtREGMF(lngIndex).mintOPEN_SW, "0")
-            txtコンピューター名.Text = .mudtREGMF(lngIndex).mstrPC_IP
-            txt端末タイプ.Text = .mudtREGMF(lngIndex).mstrTANMATU
+            txtレジ名_漢字.Text = .mudtREGMF(0).mstrNM
+            txt送受信休止.Text = Format(.mudtREGMF(0).mintOPEN_SW, "0")
+            txtコンピューター名.Text = .mudtREGMF(0).mstrPC_IP
+            txt端末タイプ.Text = .mudtREGMF(0).mstrTANMATU
 
-            txt受信ディレクトリー.Text = .mudtREGMF(lngIndex).mstrJYUSIN_DIR
+            txt受信ディレクトリー.Text = .mudtREGMF(0).mstrJYUSIN_DIR
             ' An eight-digit value is shown with slashes, e.g. 12345678 becomes 1234/56/78. A zero
             ' shows as 0000/00/00, not empty, and saves back as 0.
-            txt最終受信日.Text = Format(.mudtREGMF(lngIndex).mintRECVDATE, "0000/00/00")
+            txt最終受信日.Text = Format(.mudtREGMF(0).mintRECVDATE, "0000/00/00")
             ' E.g. 930 shows as 09:30. Saving strips the colon, giving 0930, which is 930 again.
-            txt最終受信時間.Text = Format(.mudtREGMF(lngIndex).mintRECVTIME, "00:00")
-            txt最終受信ステータス.Text = Format(.mudtREGMF(lngIndex).mintRECV, "0")
+            txt最終受信時間.Text = Format(.mudtREGMF(0).mintRECVTIME, "00:00")
+            txt最終受信ステータス.Text = Format(.mudtREGMF(0).mintRECV, "0")
             ' The last digit is always shown, so a zero count displays as 0.
-            txt最終受信ＣＮＴ.Text = Format(.mudtREGMF(lngIndex).mintRECV_CNT, "###0")
+            txt最終受信ＣＮＴ.Text = Format(.mudtREGMF(0).mintRECV_CNT, "###0")
 
-            txt最終ＥＯＤ日.Text = Format(.mudtREGMF(lngIndex).mintEODDATE, "0000/00/00")
-            txt最終ＥＯＤ時間.Text = Format(.mudtREGMF(lngIndex).mintEODTIME, "00:00")
-            txt最終ＥＯＤステータス.Text = Format(.mudtREGMF(lngIndex).mintEOD, "0")
-            txt最終ＥＯＤＣＮＴ.Text = Format(.mudtREGMF(lngIndex).mintEOD_CNT, "###0")
+            txt最終ＥＯＤ日.Text = Format(.mudtREGMF(0).mintEODDATE, "0000/00/00")
+            txt最終ＥＯＤ時間.Text = Format(.mudtREGMF(0).mintEODTIME, "00:00")
+            txt最終ＥＯＤステータス.Text = Format(.mudtREGMF(0).mintEOD, "0")
+            txt最終ＥＯＤＣＮＴ.Text = Format(.mudtREGMF(0).mintEOD_CNT, "###0")
 
-            txt配信区分.Text = Format(.mudtREGMF(lngIndex).mintSEND_SW, "0")
-            txt送信ディレクトリー.Text = .mudtREGMF(lngIndex).mstrSOSIN_DIR
-            txt最終送信日.Text = Format(.mudtREGMF(lngIndex).mintSENDDATE, "0000/00/00")
-            txt最終送信時間.Text = Format(.mudtREGMF(lngIndex).mintSENDTIME, "00:00")
-            txt最終送信ステータス.Text = Format(.mudtREGMF(lngIndex).mintSEND, "0")
-            txt最終送信ＣＮＴ.Text = Format(.mudtREGMF(lngIndex).mintSEND_CNT, "###0")
+            txt配信区分.Text = Format(.mudtREGMF(0).mintSEND_SW, "0")
+            txt送信ディレクトリー.Text = .mudtREGMF(0).mstrSOSIN_DIR
+            txt最終送信日.Text = Format(.mudtREGMF(0).mintSENDDATE, "0000/00/00")
+            txt最終送信時間.Text = Format(.mudtREGMF(0).mintSENDTIME, "00:00")
+            txt最終送信ステータス.Text = Format(.mudtREGMF(0).mintSEND, "0")
+            txt最終送信ＣＮＴ.Text = Format(.mudtREGMF(0).mintSEND_CNT, "###0")
 
         End With
 
@@ -109,7 +106,6 @@ Partial Public Class mFrmMT1204
     Private Sub subTANTO_Get(ByVal blnCheck As Boolean)
 
         Dim lngTANTO As Long
-        Dim vFunc_MSG As Object
         Dim blnFound As Boolean
 
         ' Set before any check, so every path that does not reach subTANTO_OK leaves the error
@@ -138,7 +134,7 @@ Partial Public Class mFrmMT1204
                         If gobjTanto.mintPassWord = gobjPassWord.mintPassWord Then
                             Call subTANTO_OK(lngTANTO)
                         Else
-                            vFunc_MSG = MsgBox("パスワードが違います。担当者入力できません")
+                            MsgBox("パスワードが違います。担当者入力できません")
                             mblnERR_On = True
                             subHome_Key_Down(0)
                         End If
@@ -217,7 +213,6 @@ Partial Public Class mFrmMT1204
         Dim blnExists As Boolean
         Dim blnRtn As Boolean
         Dim strMsg As String    '2004 02 13  Case別にするためADD
-        Dim lngIndex As Integer
         Dim vbResult As DialogResult
 
         strMsg = ""
@@ -243,11 +238,10 @@ Partial Public Class mFrmMT1204
 
         '再度チェックし処理選択区分
         '同じレジ番号は上記でチェックしているので形式のみ
-        lngIndex = 0
         With gobjRegmf
-            .mudtREGMF(lngIndex).mintKAISYA = gintIni会社
-            .mudtREGMF(lngIndex).mintTENPO = mintTenpo
-            .mudtREGMF(lngIndex).mintCD = mintRegmf
+            .mudtREGMF(0).mintKAISYA = gintIni会社
+            .mudtREGMF(0).mintTENPO = mintTenpo
+            .mudtREGMF(0).mintCD = mintRegmf
             ' The existence check uses only company, store and register number.
             blnExists = gobjRegmf.fncレジ集配信_get()
         End With

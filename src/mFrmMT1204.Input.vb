@@ -14,12 +14,12 @@ Partial Public Class mFrmMT1204
 	''' </summary>
 	Private Sub sub最後のテキスト()
 
-		Dim a As Integer
-		For a = 2 To mintMax_項目
-            If mudt項目Data(a).mintLevel > 0 AndAlso _
-              (mudt項目Data(a).mintLevel >= gintIni端末Level Or mudt項目Data(a).mintLevel >= gintIni担当Level) Then
-                If mudt項目Data(a).mintIndex > gintLastNns Then
-                    gintLastNns = mudt項目Data(a).mintIndex
+		Dim i As Integer
+		For i = 2 To mintMax_項目
+            If mudt項目Data(i).mintLevel > 0 AndAlso _
+              (mudt項目Data(i).mintLevel >= gintIni端末Level Or mudt項目Data(i).mintLevel >= gintIni担当Level) Then
+                If mudt項目Data(i).mintIndex > gintLastNns Then
+                    gintLastNns = mudt項目Data(i).mintIndex
                 End If
             End If
 		Next 
@@ -110,12 +110,12 @@ Partial Public Class mFrmMT1204
 
             Select Case e.KeyCode
                 Case System.Windows.Forms.Keys.Home                 'home
-                    Dim a As Integer
+                    Dim intTag As Integer
                     ' The active control's Tag is used as an index into mudt項目Data, so every
                     ' focusable control must carry its numeric item number as its Tag.
-                    a = ActiveControl.Tag
-                    If mudt項目Data(a).mintHome > 0 Then
-                        subHome_Key_Down(a)
+                    intTag = ActiveControl.Tag
+                    If mudt項目Data(intTag).mintHome > 0 Then
+                        subHome_Key_Down(intTag)
                     End If
                 Case System.Windows.Forms.Keys.Up
                     ' The flag is set before focus moves back, so any LostFocus handler that tests
@@ -270,8 +270,8 @@ Partial Public Class mFrmMT1204
                 sub処理区分画面設定()
 
             Case F出力          '１ページ
-                Dim f As New mFrmREGMF_OUT
-                With f
+                Dim objfrm As New mFrmREGMF_OUT
+                With objfrm
                     .mintInMode = 1             'マスタ出力処理  0:出力なし　1:NB（新BOOK)　　２：BOOK番号帳　３．小メッセ
                     .mintInMaster = 4          'レジ集配信マスタ
                     .mintInKaisya = gintIni会社
@@ -299,8 +299,8 @@ Partial Public Class mFrmMT1204
                     .mlngInCond3_To = 0          '条件３ TO データの大きさによる
                     .ShowDialog()
                     ' With holds its own reference to the form, so the member access below still
-                    ' works after f is cleared.
-                    f = Nothing
+                    ' works after objfrm is cleared.
+                    objfrm = Nothing
                     .mintInMode = 0
                     .Dispose()
                 End With
@@ -399,14 +399,14 @@ Partial Public Class mFrmMT1204
                 .mblnInCond1_Flag = False              '条件１ 使用可能？
                 .mstrInCond1_Name = ("")               '条件１ 項目名
                 '条件テキスト設定==============================================================ｶｽﾀﾑ
-                If CType(txt店舗ｺｰﾄﾞ, TextBox).Text = Nothing Then      'テキストの初期化
+                If txt店舗ｺｰﾄﾞ.Text = Nothing Then      'テキストの初期化
                     ' An empty store allows any store, 0 to 99999. A filled store sets From and To
                     ' to that code, so only its registers are listed.
                     .mlngInCond1_From = 0                  '条件１ FROM 現在選択中の店舗コードより
                     .mlngInCond1_To = 99999              '条件１ TO 現在選択中の店舗コードより
                 Else
-                    .mlngInCond1_From = CLng(CType(txt店舗ｺｰﾄﾞ, TextBox).Text)                  '条件１ FROM 現在選択中の店舗コードより
-                    .mlngInCond1_To = CLng(CType(txt店舗ｺｰﾄﾞ, TextBox).Text)              '条件１ TO 現在選択中の店舗コードより
+                    .mlngInCond1_From = CLng(txt店舗ｺｰﾄﾞ.Text)                  '条件１ FROM 現在選択中の店舗コードより
+                    .mlngInCond1_To = CLng(txt店舗ｺｰﾄﾞ.Text)              '条件１ TO 現在選択中の店舗コードより
                 End If
                 .mblnInCond2_Flag = True              '条件２ 使用可能？
                 .mstrInCond2_Name = ("")               '条件２ 項目名
@@ -455,12 +455,12 @@ Partial Public Class mFrmMT1204
                         .mblnInCond1_Flag = False              '条件１ 使用可能？
                         .mstrInCond1_Name = ("")               '条件１ 項目名
                         '条件テキスト設定==============================================================ｶｽﾀﾑ
-                        If CType(txt店舗ｺｰﾄﾞ, TextBox).Text = Nothing Then      'テキストの初期化
+                        If txt店舗ｺｰﾄﾞ.Text = Nothing Then      'テキストの初期化
                             .mlngInCond1_From = 0                  '条件１ FROM 現在選択中の店舗コードより
                             .mlngInCond1_To = 99999              '条件１ TO 現在選択中の店舗コードより
                         Else
-                            .mlngInCond1_From = CLng(CType(txt店舗ｺｰﾄﾞ, TextBox).Text)                  '条件１ FROM 現在選択中の店舗コードより
-                            .mlngInCond1_To = CLng(CType(txt店舗ｺｰﾄﾞ, TextBox).Text)              '条件１ TO 現在選択中の店舗コードより
+                            .mlngInCond1_From = CLng(txt店舗ｺｰﾄﾞ.Text)                  '条件１ FROM 現在選択中の店舗コードより
+                            .mlngInCond1_To = CLng(txt店舗ｺｰﾄﾞ.Text)              '条件１ TO 現在選択中の店舗コードより
                         End If
                 End Select
 
@@ -524,7 +524,7 @@ Partial Public Class mFrmMT1204
 
         Dim regchk As Boolean
 
-        Dim lngNext As Integer
+        Dim intTenpo As Integer
 
         '利用者コントロール
         mconCONTROL = ActiveControl
@@ -532,7 +532,7 @@ Partial Public Class mFrmMT1204
         '入力チェック
         If mblnChk_Cancel = True Or txt店舗ｺｰﾄﾞ.NnsErrValue Then
             '機能キーで来た場合
-        ElseIf CType(txt店舗ｺｰﾄﾞ, TextBox).Text = Nothing Then
+        ElseIf txt店舗ｺｰﾄﾞ.Text = Nothing Then
             txt店舗ｺｰﾄﾞ.Focus()
             mblnERR_On = True
 
@@ -540,22 +540,22 @@ Partial Public Class mFrmMT1204
 
             ' Only the first five characters are parsed, for example "01234" gives 1234. CInt
             ' throws on text that is not numeric.
-            lngNext = CInt(Mid(CType(txt店舗ｺｰﾄﾞ, TextBox).Text, 1, 5))
+            intTenpo = CInt(Mid(txt店舗ｺｰﾄﾞ.Text, 1, 5))
 
             '店舗ｸﾗｽへの代入
             gobjTenpo.mudtTENPO = New clsTENPO.mclsTENPO.Data(0) {}
             With gobjTenpo
                 .mudtTENPO(0).mintKAISYA = gintIni会社
-                .mudtTENPO(0).mintCD = lngNext
+                .mudtTENPO(0).mintCD = intTenpo
             End With
 
             '読込み処理（ＫＥＹアクセス）
             regchk = gobjTenpo.fnc店舗_get()
 
             If regchk = True Then
-                Call sub店舗コード判定_Get(lngNext)
+                Call sub店舗コード判定_Get(intTenpo)
             Else
-                Call sub店舗コード判定_Noget(lngNext)
+                Call sub店舗コード判定_Noget(intTenpo)
             End If
 
         End If
@@ -643,11 +643,11 @@ Partial Public Class mFrmMT1204
 
     Private Sub txtレジ番号_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtレジ番号.LostFocus
 
-        Dim lngTenpo As Integer
-        Dim lngRegmf As Integer
+        Dim intTenpo As Integer
+        Dim intRegmf As Integer
 
         'キャンセル処理
-        If CType(txt店舗ｺｰﾄﾞ, TextBox).Text = Nothing Then
+        If txt店舗ｺｰﾄﾞ.Text = Nothing Then
             mblnChk_Cancel = True
         End If
 
@@ -656,27 +656,27 @@ Partial Public Class mFrmMT1204
 
         If mblnChk_Cancel = True Or txtレジ番号.NnsErrValue Then
             'キャンセル
-        ElseIf CType(txtレジ番号, TextBox).Text = Nothing Then
+        ElseIf txtレジ番号.Text = Nothing Then
             txtレジ番号.Focus()
             mblnERR_On = True
 
         Else
 
-            lngTenpo = CInt(Mid(CType(txt店舗ｺｰﾄﾞ, TextBox).Text, 1, 5))
+            intTenpo = CInt(Mid(txt店舗ｺｰﾄﾞ.Text, 1, 5))
             'HDのみの場合
-            If lngTenpo = 0 Then
-                lngTenpo = CInt(CType(txt店舗ｺｰﾄﾞ, TextBox).Text.Trim)
+            If intTenpo = 0 Then
+                intTenpo = CInt(txt店舗ｺｰﾄﾞ.Text.Trim)
             End If
 
             ' Only the first four characters form the register number.
-            lngRegmf = CInt(Mid(CType(txtレジ番号, TextBox).Text, 1, 4))
+            intRegmf = CInt(Mid(txtレジ番号.Text, 1, 4))
 
             'レジ集配信マスタｸﾗｽへの代入
             gobjRegmf.mudtREGMF = New clsREGMF.mclsREGMF.Data(0) {}
             With gobjRegmf
                 .mudtREGMF(0).mintKAISYA = gintIni会社
-                .mudtREGMF(0).mintTENPO = lngTenpo
-                .mudtREGMF(0).mintCD = lngRegmf
+                .mudtREGMF(0).mintTENPO = intTenpo
+                .mudtREGMF(0).mintCD = intRegmf
             End With
 
             'データ読込み
@@ -685,9 +685,9 @@ Partial Public Class mFrmMT1204
             blnchk = gobjRegmf.fncレジ集配信_get()
 
             If blnchk = True Then
-                Call subレジ集配信判定_Get(lngTenpo, lngRegmf)
+                Call subレジ集配信判定_Get(intTenpo, intRegmf)
             Else
-                Call subレジ集配信判定_Noget(lngTenpo, lngRegmf)
+                Call subレジ集配信判定_Noget(intTenpo, intRegmf)
             End If
 
         End If
@@ -747,7 +747,7 @@ Partial Public Class mFrmMT1204
 
     End Sub
 
-    Private Sub subレジ集配信判定_Noget(ByVal intTenpo As Integer, ByVal intregmf As Integer)
+    Private Sub subレジ集配信判定_Noget(ByVal intTenpo As Integer, ByVal intRegmf As Integer)
 
         ' A missing record starts a new entry in free or new mode, filled from each item's
         ' mstrNewSet. In change or delete mode it is an error.
@@ -796,10 +796,10 @@ Partial Public Class mFrmMT1204
             CntFP.cntsubFP_Disp(5)      '店舗
 
 
-            mintRegmf = intregmf
+            mintRegmf = intRegmf
         Else
 
-            lblレジ番号コメント.Text = intregmf & " は未登録です。"
+            lblレジ番号コメント.Text = intRegmf & " は未登録です。"
             MsgBox("レジ番号は未登録です。", MsgBoxStyle.OkOnly, "注意")
 
             mblnERR_On = True

@@ -334,22 +334,20 @@ Partial Public Class mFrmMT1204
     ''' later field by one, so field 10 would land in mintTabStop's place.
     ''' </summary>
     Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim j As Integer
-        j = intI
-        mudt項目Data(j).mstrName = strData(0)
-        mudt項目Data(j).mintLevel = CInt(strData(1))
-        mudt項目Data(j).mintTag = CInt(strData(2))
-        mudt項目Data(j).mintLine = CInt(strData(3))
-        mudt項目Data(j).mintPos1 = CInt(strData(4))
-        mudt項目Data(j).mintPos2 = CInt(strData(5))
-        mudt項目Data(j).mintPos3 = CInt(strData(6))
-        mudt項目Data(j).mintPos4 = CInt(strData(7))
-        mudt項目Data(j).mintIndex = CInt(strData(8))
-        mudt項目Data(j).mintTabStop = CInt(strData(9))
-        mudt項目Data(j).mintHome = CInt(strData(10))
-        mudt項目Data(j).mstrNewSet = strData(11)
-        mudt項目Data(j).mstrMemo1 = strData(12)
-        mudt項目Data(j).mstrMemo2 = strData(13)
+        mudt項目Data(intI).mstrName = strData(0)
+        mudt項目Data(intI).mintLevel = CInt(strData(1))
+        mudt項目Data(intI).mintTag = CInt(strData(2))
+        mudt項目Data(intI).mintLine = CInt(strData(3))
+        mudt項目Data(intI).mintPos1 = CInt(strData(4))
+        mudt項目Data(intI).mintPos2 = CInt(strData(5))
+        mudt項目Data(intI).mintPos3 = CInt(strData(6))
+        mudt項目Data(intI).mintPos4 = CInt(strData(7))
+        mudt項目Data(intI).mintIndex = CInt(strData(8))
+        mudt項目Data(intI).mintTabStop = CInt(strData(9))
+        mudt項目Data(intI).mintHome = CInt(strData(10))
+        mudt項目Data(intI).mstrNewSet = strData(11)
+        mudt項目Data(intI).mstrMemo1 = strData(12)
+        mudt項目Data(intI).mstrMemo2 = strData(13)
 
     End Sub
 
